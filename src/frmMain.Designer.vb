@@ -244,6 +244,7 @@ Partial Public Class frmMain
         'frmMain
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(192, Byte))
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.Controls.Add(Me.lbllimit)
         Me.Controls.Add(Me.lblConfirmation)
         Me.Controls.Add(Me.pnlCard)
