@@ -43,10 +43,10 @@ Public Class frmMain
     Private f_iCorrect As Short
 
     ''' <summary>
-    ''' Top of the random draw: Int(f_iLimit * Rnd() + 1) gives 1 to f_iLimit, so 8 gives 1-8 and 11
-    ''' gives 1-11.
+    ''' Top of the random draw: Int(f_iLimit * Rnd() + 1) gives 1 to f_iLimit, so 9 gives 1-9 and 12
+    ''' gives 1-12.
     ''' </summary>
-    Private f_iLimit As Short = 8
+    Private f_iLimit As Short = 9
 
     Private Sub optAddition_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optAddition.CheckedChanged
 
@@ -210,7 +210,7 @@ Public Class frmMain
             Case Operation.Subtract
                 iAnswer = CType(iNum1 - iNum2, Short)
             Case Operation.Multiply
-                ' With the largest limit of 11 the biggest product is 121, far below the Short
+                ' With the largest limit of 12 the biggest product is 144, far below the Short
                 ' maximum.
                 iAnswer = CType(iNum1 * iNum2, Short)
             Case Operation.Divide
@@ -372,7 +372,7 @@ Public Class frmMain
     ''' </summary>
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
 
-        f_iLimit = 8
+        f_iLimit = 9
         lbllimit.Text = "0-9"
         MenuItem4.Checked = True
         MenuItem3.Checked = False
@@ -381,7 +381,7 @@ Public Class frmMain
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
 
-        f_iLimit = 11
+        f_iLimit = 12
         lbllimit.Text = "0-12"
         MenuItem4.Checked = False
         MenuItem3.Checked = True

@@ -28,8 +28,8 @@ Public Class frmMainTests
     <Fact>
     Public Sub StartDealsAnAdditionCard()
         Using form As frmMain = ShownForm()
-            Assert.InRange(CInt(form.lblTopNum.Text), 1, 8)
-            Assert.InRange(CInt(form.lblBottomNum.Text), 1, 8)
+            Assert.InRange(CInt(form.lblTopNum.Text), 1, 9)
+            Assert.InRange(CInt(form.lblBottomNum.Text), 1, 9)
             Assert.NotNull(RightChoice(form))
             Assert.False(form.lblAnswer.Visible)
             Assert.False(form.lblConfirmation.Visible)
@@ -62,7 +62,7 @@ Public Class frmMainTests
             form.lblTopNum.Text = "0"
 
             form.cmdNextCard.PerformClick()
-            Assert.InRange(CInt(form.lblTopNum.Text), 1, 8)
+            Assert.InRange(CInt(form.lblTopNum.Text), 1, 9)
             Assert.NotNull(RightChoice(form))
             Assert.All(Choices(form), Sub(b) Assert.True(b.Enabled))
             Assert.False(form.lblAnswer.Visible)
@@ -107,13 +107,13 @@ Public Class frmMainTests
             Assert.Equal("0-12", form.lbllimit.Text)
             Assert.True(form.MenuItem3.Checked)
             Assert.False(form.MenuItem4.Checked)
-            Assert.True(HighestOfCards(form, 11) > 8)
+            Assert.True(HighestOfCards(form, 12) > 9)
 
             form.MenuItem4.PerformClick()
             Assert.Equal("0-9", form.lbllimit.Text)
             Assert.True(form.MenuItem4.Checked)
             Assert.False(form.MenuItem3.Checked)
-            HighestOfCards(form, 8)
+            HighestOfCards(form, 9)
         End Using
     End Sub
 
