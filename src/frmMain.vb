@@ -52,7 +52,7 @@ Public Class frmMain
 
         ' Each handler's image index is one less than the code it stores.
         picOperation.Image = imlImages.Images.Item(0)
-        f_iOperation = 1
+        f_iOperation = Operation.Add
         NextCard()
 
     End Sub
@@ -60,7 +60,7 @@ Public Class frmMain
     Private Sub optSubtraction_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optSubtraction.CheckedChanged
 
         picOperation.Image = imlImages.Images.Item(1)
-        f_iOperation = 2
+        f_iOperation = Operation.Subtract
         NextCard()
 
     End Sub
@@ -68,7 +68,7 @@ Public Class frmMain
     Private Sub optMultiplication_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optMultiplication.CheckedChanged
 
         picOperation.Image = imlImages.Images.Item(2)
-        f_iOperation = 3
+        f_iOperation = Operation.Multiply
         NextCard()
 
     End Sub
@@ -76,7 +76,7 @@ Public Class frmMain
     Private Sub optDivision_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optDivision.CheckedChanged
 
         picOperation.Image = imlImages.Images.Item(3)
-        f_iOperation = 4
+        f_iOperation = Operation.Divide
         NextCard()
 
     End Sub
@@ -112,14 +112,14 @@ Public Class frmMain
 
         Select Case f_iOperation
 
-            Case 1, 3
+            Case Operation.Add, Operation.Multiply
                 'Generate two random number for the card
                 lblTopNum.Text = Int((f_iLimit * Rnd()) + 1)
                 lblBottomNum.Text = Int((f_iLimit * Rnd()) + 1)
 
             ' The larger number goes on top so the difference is never negative; equal draws give
             ' 0.
-            Case 2
+            Case Operation.Subtract
                 'Generate two random numbers for the card
                 iNum1 = CType(Int((f_iLimit * Rnd()) + 1), Short)
                 iNum2 = CType(Int((f_iLimit * Rnd()) + 1), Short)
@@ -136,7 +136,7 @@ Public Class frmMain
             ' Redraws until the top divides evenly by the bottom, e.g. 6 and 3 is kept and 7 and 3
             ' is redrawn. The bottom is at least 1, so Mod never divides by zero, and a bottom of
             ' 1 always ends the loop.
-            Case 4
+            Case Operation.Divide
                 Do
                     'Generate two random numbers for the card
                     iNum1 = CType(Int((f_iLimit * Rnd()) + 1), Short)
@@ -243,13 +243,13 @@ Public Class frmMain
 
         'Calculate the correct answer
         Select Case iOperand
-            Case 1
+            Case Operation.Add
                 iAnswer = CType(CType(lblTopNum.Text, Short) + CType(lblBottomNum.Text, Short), Short)
-            Case 2
+            Case Operation.Subtract
                 iAnswer = CType(CType(lblTopNum.Text, Short) - CType(lblBottomNum.Text, Short), Short)
-            Case 3
+            Case Operation.Multiply
                 iAnswer = CType(CType(lblTopNum.Text, Short) * CType(lblBottomNum.Text, Short), Short)
-            Case 4
+            Case Operation.Divide
                 iAnswer = CType(CType(lblTopNum.Text, Short) / CType(lblBottomNum.Text, Short), Short)
 
         End Select
