@@ -167,7 +167,7 @@ Public Class frmMain
 
         'Get a random number from 1 - 4
         Randomize()
-        iCorrectAnswerPosition = CType(Int((4 * Rnd()) + 1), String)
+        iCorrectAnswerPosition = CType(Int((4 * Rnd()) + 1), Short)
 
         'Calculate the correct answer
         iCorrectAnswer = CorrectAnswer(CType(lblTopNum.Text, Short), CType(lblBottomNum.Text, Short), f_iOperation)
@@ -176,9 +176,9 @@ Public Class frmMain
         cmdChoice1.Text = CType(iCorrectAnswer + 1, String)
         ' Math.Abs keeps these choices non-negative. For an answer of 5 the buttons start as 6, 2,
         ' 9 and 3.
-        cmdChoice2.Text = CType((Math.Abs(iCorrectAnswer - 3)), String)
+        cmdChoice2.Text = CType(Math.Abs(iCorrectAnswer - 3), String)
         cmdChoice3.Text = CType(iCorrectAnswer + 4, String)
-        cmdChoice4.Text = CType((Math.Abs(iCorrectAnswer - 2)), String)
+        cmdChoice4.Text = CType(Math.Abs(iCorrectAnswer - 2), String)
 
         'Add the correct answer to the specified command button
         Select Case iCorrectAnswerPosition
@@ -206,13 +206,13 @@ Public Class frmMain
         Select Case iOperand
 
             Case Operation.Add
-                iAnswer = CType(iNum1 + iNum2, Short)
+                iAnswer = iNum1 + iNum2
             Case Operation.Subtract
-                iAnswer = CType(iNum1 - iNum2, Short)
+                iAnswer = iNum1 - iNum2
             Case Operation.Multiply
                 ' With the largest limit of 12 the biggest product is 144, far below the Short
                 ' maximum.
-                iAnswer = CType(iNum1 * iNum2, Short)
+                iAnswer = iNum1 * iNum2
             Case Operation.Divide
                 ' "/" gives a Double, but the numbers always divide evenly, so the cast loses
                 ' nothing.
@@ -244,11 +244,11 @@ Public Class frmMain
         'Calculate the correct answer
         Select Case iOperand
             Case Operation.Add
-                iAnswer = CType(CType(lblTopNum.Text, Short) + CType(lblBottomNum.Text, Short), Short)
+                iAnswer = CType(lblTopNum.Text, Short) + CType(lblBottomNum.Text, Short)
             Case Operation.Subtract
-                iAnswer = CType(CType(lblTopNum.Text, Short) - CType(lblBottomNum.Text, Short), Short)
+                iAnswer = CType(lblTopNum.Text, Short) - CType(lblBottomNum.Text, Short)
             Case Operation.Multiply
-                iAnswer = CType(CType(lblTopNum.Text, Short) * CType(lblBottomNum.Text, Short), Short)
+                iAnswer = CType(lblTopNum.Text, Short) * CType(lblBottomNum.Text, Short)
             Case Operation.Divide
                 iAnswer = CType(CType(lblTopNum.Text, Short) / CType(lblBottomNum.Text, Short), Short)
 
