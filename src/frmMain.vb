@@ -199,11 +199,11 @@ Public Class frmMain
     ''' Also writes lblAnswer, which the click handlers show after a pick. The ByRef arguments are
     ''' not changed.
     ''' </summary>
-    Private Function CorrectAnswer(ByRef iNum1 As Short, ByRef iNum2 As Short, ByRef iOperand As Short) As Short
+    Private Function CorrectAnswer(ByRef iNum1 As Short, ByRef iNum2 As Short, ByRef iOperation As Short) As Short
 
         Dim iAnswer As Short
 
-        Select Case iOperand
+        Select Case iOperation
 
             Case Operation.Add
                 iAnswer = iNum1 + iNum2
@@ -230,7 +230,7 @@ Public Class frmMain
     ''' Recomputes the answer from the card labels, so these cases must stay in step with
     ''' CorrectAnswer.
     ''' </summary>
-    Private Function CorrectAnswerSelected(ByVal iOperand As Short, ByVal sNumber As String) As Boolean
+    Private Function CorrectAnswerSelected(ByVal iOperation As Short, ByVal sNumber As String) As Boolean
 
         Dim iAnswer As Short
         Dim iSelectedAnswer As Short
@@ -242,7 +242,7 @@ Public Class frmMain
         cmdChoice4.Enabled = False
 
         'Calculate the correct answer
-        Select Case iOperand
+        Select Case iOperation
             Case Operation.Add
                 iAnswer = CType(lblTopNum.Text, Short) + CType(lblBottomNum.Text, Short)
             Case Operation.Subtract
